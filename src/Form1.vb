@@ -3,6 +3,14 @@ Public Class Form1
     Public appDataPath = My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData
     Public apppath = Application.StartupPath
 
+    ' The last image and export paths, the layout file now open ("" for none) and the sheet last built.
+    Public loadDir As String = ""
+    Public saveDir As String = ""
+    Public currentLayout As String = ""
+    Public bufferImage As Bitmap
+
+    Const layoutFilter As String = "Sprite Sheet Layout (*.ssl)|*.ssl"
+
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         addimages()
@@ -294,7 +302,7 @@ Public Class Form1
         frmAbout.Show()
     End Sub
 
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, SaveSpriteSheetLayoutToolStripMenuItem.Click
         saveProject()
     End Sub
 
@@ -446,5 +454,135 @@ Public Class Form1
         lstFileList.Items.Clear()
         currentLayout = ""
         loadProject("")
+    End Sub
+
+    ''' <summary>
+    ''' Lays the listed images into cells of Sprite Width x Sprite Height, columns cells to a row.
+    ''' Each image keeps its own size, moved by the offsets and clipped to its cell. When singleAdd
+    ''' is set, the cells first take the size of the first image.
+    ''' </summary>
+    Public Sub generateSheet(ByVal columns As Integer, ByVal singleAdd As Boolean)
+        Dim cnt As Integer = lstFileList.Items.Count
+
+        If cnt = 0 Then
+            bufferImage = Nothing
+            pbSheet.Image = Nothing
+            lblSpriteCount.Text = "0"
+            lblSheetWidth.Text = "0"
+            lblSheetHeight.Text = "0"
+            Exit Sub
+        End If
+
+        If singleAdd Then
+            Try
+                Using first As New Bitmap(lstFileList.Items(0).Tag.ToString)
+                    txtSpriteWidth.Value = Math.Min(Math.Max(first.Width, txtSpriteWidth.Minimum), txtSpriteWidth.Maximum)
+                    txtSpriteHeight.Value = Math.Min(Math.Max(first.Height, txtSpriteHeight.Minimum), txtSpriteHeight.Maximum)
+                End Using
+            Catch
+            End Try
+        End If
+
+        Dim w As Integer = txtSpriteWidth.Value
+        Dim h As Integer = txtSpriteHeight.Value
+        Dim sheet As New Bitmap(Math.Min(columns, cnt) * w, ((cnt + columns - 1) \ columns) * h)
+
+        Using g As Graphics = Graphics.FromImage(sheet)
+            g.Clear(Color.Transparent)
+            For i As Integer = 0 To cnt - 1
+                Dim cell As New Rectangle((i Mod columns) * w, (i \ columns) * h, w, h)
+                Try
+                    Using img As New Bitmap(lstFileList.Items(i).Tag.ToString)
+                        g.SetClip(cell)
+                        g.DrawImage(img, New Rectangle(cell.X + txtXOffset.Value, cell.Y + txtYOffset.Value, img.Width, img.Height))
+                    End Using
+                Catch
+                    ' A file that can no longer be read leaves its cell empty.
+                End Try
+            Next
+        End Using
+
+        bufferImage = sheet
+        pbSheet.Image = bufferImage
+        lblSpriteCount.Text = cnt
+        lblSheetWidth.Text = sheet.Width
+        lblSheetHeight.Text = sheet.Height
+    End Sub
+
+    ' Sprite Width, Sprite Height, Column Count, X Offset and Y Offset, one a line: the start of
+    ' both a layout and the settings.
+    Private Function sheetValues() As List(Of String)
+        Return New List(Of String) From {txtSpriteWidth.Value, txtSpriteHeight.Value, txtColumnCount.Value, txtXOffset.Value, txtYOffset.Value}
+    End Function
+
+    Private Sub applySheetValues(ByVal lines() As String)
+        txtSpriteWidth.Value = lines(0)
+        txtSpriteHeight.Value = lines(1)
+        txtColumnCount.Value = lines(2)
+        txtXOffset.Value = lines(3)
+        txtYOffset.Value = lines(4)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the layout to currentLayout, asking for a file first when there is none: the five
+    ''' sheet values, then the full path of each list entry in list order.
+    ''' </summary>
+    Public Sub saveProject()
+        If currentLayout = "" Then
+            SaveFileDialog1.Filter = layoutFilter
+            If SaveFileDialog1.ShowDialog <> DialogResult.OK Then Exit Sub
+            currentLayout = SaveFileDialog1.FileName
+        End If
+
+        Dim lines As List(Of String) = sheetValues()
+        For Each itm As ListViewItem In lstFileList.Items
+            lines.Add(itm.Tag)
+        Next
+        IO.File.WriteAllLines(currentLayout, lines)
+    End Sub
+
+    ''' <summary>
+    ''' Opens a layout written by saveProject, asking for a file when path is "".
+    ''' </summary>
+    Public Sub loadProject(ByVal path As String)
+        If path = "" Then
+            OpenFileDialog1.Filter = layoutFilter
+            If OpenFileDialog1.ShowDialog <> DialogResult.OK Then Exit Sub
+            path = OpenFileDialog1.FileName
+        End If
+
+        Try
+            Dim lines() As String = IO.File.ReadAllLines(path)
+            applySheetValues(lines)
+
+            lstFileList.Items.Clear()
+            For i As Integer = 5 To lines.Length - 1
+                lstFileList.Items.Add(Mid$(lines(i), InStrRev(lines(i), IO.Path.DirectorySeparatorChar) + 1)).Tag = lines(i)
+            Next
+
+            currentLayout = path
+            generateSheet(txtColumnCount.Value, False)
+        Catch
+            MsgBox("Cannot open the sprite sheet layout " & path & ".", vbOKOnly, "Sprite Sheet Producer")
+        End Try
+    End Sub
+
+    ' The settings panel and the last image and export paths, kept in appDataPath.
+    Public Sub saveSettings()
+        Dim lines As List(Of String) = sheetValues()
+        lines.AddRange({chkUpdateAuto.Checked, loadDir, saveDir})
+        IO.File.WriteAllLines(IO.Path.Combine(appDataPath, "settings.txt"), lines)
+    End Sub
+
+    Public Sub loadSettings()
+        Dim file As String = IO.Path.Combine(appDataPath, "settings.txt")
+        ' On a first run there is no file, and the designer's values stay.
+        If Not IO.File.Exists(file) Then Exit Sub
+
+        Dim lines() As String = IO.File.ReadAllLines(file)
+        applySheetValues(lines)
+        chkUpdateAuto.Checked = lines(5)
+        loadDir = lines(6)
+        saveDir = lines(7)
     End Sub
 End Class
