@@ -29,22 +29,22 @@ Public Class Form1
 
 
         If loadDir <> "" Then
-            OpenFileDialog1.InitialDirectory = loadDir
+            OpenFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(loadDir)
         End If
 
         OpenFileDialog1.Filter = "Image Files|*.png;*.jpg;*.gif;*.bmp;"
 
         If OpenFileDialog1.ShowDialog = DialogResult.OK Then
-            ' The chosen path is kept and used as the starting location of the next open dialog.
+            ' The chosen path is kept, and its folder is the starting location of the next open dialog.
             loadDir = OpenFileDialog1.FileName
 
             Dim fnd As String
 
             For Each s In OpenFileDialog1.FileNames
 
-                ' This keeps the text after the last backslash, so "C:\art\walk1.png" shows as
-                ' "walk1.png". With no backslash, InStrRev gives 0 and the whole string is kept.
-                fnd = Mid$(s, InStrRev(s, "\") + 1)
+                ' This keeps the text after the last path separator, so "C:\art\walk1.png" shows as
+                ' "walk1.png". With no separator, InStrRev gives 0 and the whole string is kept.
+                fnd = Mid$(s, InStrRev(s, IO.Path.DirectorySeparatorChar) + 1)
 
                 itmX = lstFileList.Items.Add(fnd)
                 ' Tag holds the full path. Preview and reordering read the file path from here,
@@ -72,14 +72,15 @@ Public Class Form1
         If dropTarget.Item Is Nothing Then
             For Each itm In items
                 ' Clones are added, so the originals stay in place until the drag source removes
-                ' them after a Move.
-                lv.Items.Add(itm.Clone)
+                ' them after a Move. Mono's Clone copies Selected, so each clone is deselected, or
+                ' that removal would take it too.
+                lv.Items.Add(itm.Clone).Selected = False
             Next
         Else
             For Each itm1 In items
                 ' Each insert lands before the target item and pushes it down one place, so the
                 ' dropped items keep their original order just above the target.
-                lv.Items.Insert(dropTarget.Item.Index, itm1.Clone)
+                lv.Items.Insert(dropTarget.Item.Index, itm1.Clone).Selected = False
             Next
         End If
 
@@ -92,12 +93,13 @@ Public Class Form1
     End Sub
 
    
-    Private Sub lstFileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstFileList.DragEnter
+    Private Sub lstFileList_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lstFileList.DragEnter, lstFileList.DragOver
 
         If e.Data.GetDataPresent(GetType(ListView.SelectedListViewItemCollection)) Then
             ' Bit 8 of KeyState is the Ctrl key, so holding Ctrl copies the dragged items and a
-            ' plain drag moves them.
-            If (e.KeyState And 8) = 8 Then
+            ' plain drag moves them. Mono leaves KeyState 0 during a drag, so ModifierKeys is read
+            ' too, and DragOver follows the key while the drag goes on.
+            If (e.KeyState And 8) = 8 OrElse (Control.ModifierKeys And Keys.Control) = Keys.Control Then
                 e.Effect = DragDropEffects.Copy
             Else
                 e.Effect = DragDropEffects.Move
@@ -117,6 +119,8 @@ Public Class Form1
                 For Each itm In lv.SelectedItems
                     lv.Items.Remove(itm)
                 Next
+                ' The drop rebuilt the sheet while the originals were still listed.
+                If chkUpdateAuto.Checked Then generateSheet(txtColumnCount.Value, False)
             End If
         End If
     End Sub
@@ -241,11 +245,11 @@ Public Class Form1
         SaveFileDialog1.Filter = "PNG Image (*.png)|*.png|JPG Image (*.jpg)|*.jpg|BMP Image (*.bmp)|*.bmp"
         SaveFileDialog1.RestoreDirectory = True
         If saveDir <> "" Then
-            SaveFileDialog1.InitialDirectory = saveDir
+            SaveFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(saveDir)
         End If
         Dim ext As String
         If SaveFileDialog1.ShowDialog = DialogResult.OK Then
-            ' This holds the last exported file path and is reused as the next starting location.
+            ' This holds the last exported file path; its folder is the next starting location.
             saveDir = SaveFileDialog1.FileName
             ' This takes the last four characters in lower case, so "Walk.PNG" gives ".png". A
             ' name like "walk.jpeg" gives "jpeg" and gets the unsupported-type message.
