@@ -1,19 +1,12 @@
 Public Class LayoutTests
 
-    Private Shared Function Names(ByVal f As Form1) As String()
-        Return f.lstFileList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
-    End Function
-
-    Private Shared Function Images() As Dictionary(Of String, Color)
-        Return New Dictionary(Of String, Color) From {{"a.png", Color.Red}, {"b.png", Color.Lime}, {"c.png", Color.Blue}}
-    End Function
-
     <Fact>
     Public Sub SaveNewAndOpenLayout()
-        Dim f As Form1 = StartWithImages(Images())
+        Dim f As Form1 = StartWithImages(ThreeImages())
         f.txtColumnCount.Value = 2
         f.txtXOffset.Value = 1
         f.txtYOffset.Value = -1
+        f.lstFileList.Items(2).Selected = True
         f.btnMoveUp.PerformClick()
         Dim order As String() = Names(f)
         Dim layout As String = IO.Path.Combine(NewFolder(), "walk.ssl")
@@ -33,7 +26,7 @@ Public Class LayoutTests
         Answer(AddressOf f.OpenSpriteSheetLayoutToolStripMenuItem.PerformClick, Press("Open"))
         Assert.Equal(order, Names(f))
         Assert.Equal(IO.Path.Combine(IO.Path.GetDirectoryName(CStr(f.loadDir)), order(0)), f.lstFileList.Items(0).Tag)
-        Assert.Equal({8D, 8D, 2D, 1D, -1D}, {f.txtSpriteWidth.Value, f.txtSpriteHeight.Value, f.txtColumnCount.Value, f.txtXOffset.Value, f.txtYOffset.Value})
+        Assert.Equal({8D, 8D, 2D, 1D, -1D}, Values(f))
         Assert.Equal(layout, f.currentLayout)
         Assert.Equal(New Size(16, 16), f.bufferImage.Size)
         Quit(f)
@@ -41,7 +34,7 @@ Public Class LayoutTests
 
     <Fact>
     Public Sub SaveAsksForANameOnlyWhenThereIsNone()
-        Dim f As Form1 = StartWithImages(Images())
+        Dim f As Form1 = StartWithImages(ThreeImages())
         Dim layout As String = IO.Path.Combine(NewFolder(), "a.ssl")
         f.currentLayout = layout
         Assert.Empty(Answer(AddressOf f.SaveSpriteSheetLayoutToolStripMenuItem.PerformClick))
@@ -87,7 +80,7 @@ Public Class LayoutTests
     Public Sub SettingsAreKeptBetweenRunsAndAFirstRunKeepsTheDesignersValues()
         Dim appData As String = NewFolder()
         Dim f As Form1 = Start(appData, {})
-        Assert.Equal({32D, 32D, 6D, 0D, 0D}, {f.txtSpriteWidth.Value, f.txtSpriteHeight.Value, f.txtColumnCount.Value, f.txtXOffset.Value, f.txtYOffset.Value})
+        Assert.Equal({32D, 32D, 6D, 0D, 0D}, Values(f))
         Assert.False(f.chkUpdateAuto.Checked)
 
         f.txtSpriteWidth.Value = 24
@@ -102,7 +95,7 @@ Public Class LayoutTests
         Assert.True(f.IsDisposed)
 
         Dim g As Form1 = Start(appData, {})
-        Assert.Equal({24D, 20D, 4D, -3D, 2D}, {g.txtSpriteWidth.Value, g.txtSpriteHeight.Value, g.txtColumnCount.Value, g.txtXOffset.Value, g.txtYOffset.Value})
+        Assert.Equal({24D, 20D, 4D, -3D, 2D}, Values(g))
         Assert.True(g.chkUpdateAuto.Checked)
         Assert.Equal({"/art/walk1.png", "/out/sheet.png"}, {g.loadDir, g.saveDir})
         Quit(g)
@@ -110,7 +103,7 @@ Public Class LayoutTests
 
     <Fact>
     Public Sub ClosingAsksToSaveTheLayout()
-        Dim f As Form1 = StartWithImages(Images())
+        Dim f As Form1 = StartWithImages(ThreeImages())
         Dim layout As String = IO.Path.Combine(NewFolder(), "a.ssl")
         f.currentLayout = layout
 

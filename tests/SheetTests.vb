@@ -4,10 +4,6 @@ Public Class SheetTests
     Private Shared ReadOnly Lime As Integer = Color.Lime.ToArgb
     Private Shared ReadOnly Blue As Integer = Color.Blue.ToArgb
 
-    Private Shared Function ThreeImages() As Dictionary(Of String, Color)
-        Return New Dictionary(Of String, Color) From {{"a.png", Color.Red}, {"b.png", Color.Lime}, {"c.png", Color.Blue}}
-    End Function
-
     <Fact>
     Public Sub AddImagesLaysThemOutInRowsOfColumnCount()
         Dim folder As String = NewFolder()
@@ -21,15 +17,15 @@ Public Class SheetTests
         Answer(AddressOf f.ToolStripButton1.PerformClick, Choose("Open", "a.png", "b.png", "c.png"))
 
         ' The dialog gives the files in the folder's order; the sheet follows the list's.
-        Dim names As String() = f.lstFileList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
-        Assert.Equal({"a.png", "b.png", "c.png"}, names.OrderBy(Function(n) n))
-        Assert.Equal(IO.Path.Combine(folder, names(2)), f.lstFileList.Items(2).Tag)
+        Dim listed As String() = Names(f)
+        Assert.Equal({"a.png", "b.png", "c.png"}, listed.OrderBy(Function(n) n))
+        Assert.Equal(IO.Path.Combine(folder, listed(2)), f.lstFileList.Items(2).Tag)
         ' The first add takes the first image's size for the cells.
         Assert.Equal(8, f.txtSpriteWidth.Value)
         Assert.Equal(New Size(16, 16), f.bufferImage.Size)
         Assert.Same(f.bufferImage, f.pbSheet.Image)
         Assert.Equal({"3", "16", "16"}, {f.lblSpriteCount.Text, f.lblSheetWidth.Text, f.lblSheetHeight.Text})
-        Dim colors As Integer() = names.Select(Function(n) ThreeImages()(n).ToArgb).Concat({0}).ToArray
+        Dim colors As Integer() = listed.Select(Function(n) ThreeImages()(n).ToArgb).Concat({0}).ToArray
         Assert.Equal(colors, {Pixel(f, 4, 4), Pixel(f, 12, 4), Pixel(f, 4, 12), Pixel(f, 12, 12)})
         Quit(f)
     End Sub
@@ -78,7 +74,7 @@ Public Class SheetTests
         items(1).Selected = True
         Assert.Equal(New Size(8, 8), f.pbPreview.Image.Size)
         f.btnMoveUp.PerformClick()
-        Assert.Equal({"b.png", "a.png", "c.png"}, items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"b.png", "a.png", "c.png"}, Names(f))
         Assert.True(items(0).Selected)
         Assert.Equal(Lime, Pixel(f, 0, 0))
         ' At the top, Up does nothing.
@@ -90,7 +86,7 @@ Public Class SheetTests
         f.btnMoveDown.PerformClick()
         Assert.Equal("c.png", items(2).Text)
         f.Button2.PerformClick()
-        Assert.Equal({"b.png", "a.png"}, items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"b.png", "a.png"}, Names(f))
         Quit(f)
     End Sub
 
@@ -129,11 +125,11 @@ Public Class SheetTests
         f.chkUpdateAuto.Checked = True
 
         DragFirstToEnd(f.lstFileList, False)
-        Assert.Equal({"b.png", "c.png", "a.png"}, f.lstFileList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"b.png", "c.png", "a.png"}, Names(f))
         Assert.Equal({Lime, Red}, {Pixel(f, 0, 0), Pixel(f, 16, 0)})
 
         DragFirstToEnd(f.lstFileList, True)
-        Assert.Equal({"b.png", "c.png", "a.png", "b.png"}, f.lstFileList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+        Assert.Equal({"b.png", "c.png", "a.png", "b.png"}, Names(f))
         Assert.Equal(New Size(32, 8), f.bufferImage.Size)
         Quit(f)
     End Sub

@@ -1,7 +1,3 @@
-Imports System.Collections.ObjectModel
-Imports System.Reflection
-Imports Microsoft.VisualBasic.ApplicationServices
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -19,7 +15,7 @@ Friend Module TestApp
 
     ''' <summary>As Start, with a step for the evaluation dialog too.</summary>
     Function Launch(ByVal appData As String, ByVal args() As String, ParamArray steps() As Action(Of Form)) As Form1
-        GetType(ConsoleApplicationBase).GetProperty("InternalCommandLine", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(Global.SpriteSheet_Producer.My.Application, New ReadOnlyCollection(Of String)(args))
+        GetType(ApplicationServices.ConsoleApplicationBase).GetProperty("InternalCommandLine", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(Global.SpriteSheet_Producer.My.Application, New ObjectModel.ReadOnlyCollection(Of String)(args))
         Dim f As New Form1 With {.appDataPath = appData}
         Dim seen As List(Of String) = Answer(AddressOf f.Show, steps)
         Assert.Equal("Evaluation Version", seen(0))
@@ -72,6 +68,19 @@ Friend Module TestApp
                    Next
                    Press(button)(f)
                End Sub
+    End Function
+
+    Function ThreeImages() As Dictionary(Of String, Color)
+        Return New Dictionary(Of String, Color) From {{"a.png", Color.Red}, {"b.png", Color.Lime}, {"c.png", Color.Blue}}
+    End Function
+
+    Function Names(ByVal f As Form1) As String()
+        Return f.lstFileList.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray
+    End Function
+
+    ''' <summary>Sprite Width, Sprite Height, Column Count, X Offset and Y Offset.</summary>
+    Function Values(ByVal f As Form1) As Decimal()
+        Return {f.txtSpriteWidth.Value, f.txtSpriteHeight.Value, f.txtColumnCount.Value, f.txtXOffset.Value, f.txtYOffset.Value}
     End Function
 
     Function NewFolder() As String
