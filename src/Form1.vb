@@ -484,6 +484,7 @@ Public Class Form1
                     txtSpriteHeight.Value = Math.Min(Math.Max(first.Height, txtSpriteHeight.Minimum), txtSpriteHeight.Maximum)
                 End Using
             Catch
+                ' An unreadable first file leaves the sprite size as it is.
             End Try
         End If
 
