@@ -131,6 +131,7 @@ Public Class Form1
             ' SelectedItems(0) throws. The empty Catch absorbs that and unreadable files, and the
             ' previous preview stays shown.
             Dim loadimg As New Bitmap(lstFileList.SelectedItems(0).Tag.ToString)
+            If pbPreview.Image IsNot Nothing Then pbPreview.Image.Dispose()
             pbPreview.Image = loadimg
         Catch
 
@@ -199,6 +200,9 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+        ' A minimized window, or one narrower than the panel, leaves no room for the split, so the
+        ' splitters stay where they are.
+        If SplitContainer2.Width - 220 < SplitContainer2.Panel1MinSize Then Exit Sub
         SplitContainer2.SplitterDistance = (SplitContainer2.Width - 220)
         SplitContainer1.SplitterDistance = 200
 

@@ -25,6 +25,10 @@ Public Class EvaluationTests
         Assert.False(dialog.checkSerialNumber)
         Assert.True(f.Visible)
         Assert.Equal("Sprite Sheet Producer", f.Text)
+        ' A window narrower than the settings panel gets no error; wide again, the panel keeps 220 px.
+        Assert.Empty(Answer(Sub() f.Width = 300))
+        f.Width = 1100
+        Assert.Equal(f.SplitContainer2.Width - 220, f.SplitContainer2.SplitterDistance)
         Quit(f)
     End Sub
 
