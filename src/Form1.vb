@@ -20,12 +20,12 @@ Public Class Form1
         Dim s As String
         Dim itmX As ListViewItem
         Dim cnt As Integer
-        Dim singleAdd As Boolean = False
+        Dim firstAdd As Boolean = False
 
         cnt = lstFileList.Items.Count
 
         ' This is True only when the list was empty before this add.
-        If cnt = 0 Then singleAdd = True
+        If cnt = 0 Then firstAdd = True
 
 
         If loadDir <> "" Then
@@ -54,7 +54,7 @@ Public Class Form1
             Next
 
             ' This rebuilds after every add, whatever the auto-update box says.
-            generateSheet(txtColumnCount.Value, singleAdd)
+            generateSheet(txtColumnCount.Value, firstAdd)
 
         End If
     End Sub
@@ -466,10 +466,10 @@ Public Class Form1
 
     ''' <summary>
     ''' Lays the listed images into cells of Sprite Width x Sprite Height, columns cells to a row.
-    ''' Each image keeps its own size, moved by the offsets and clipped to its cell. When singleAdd
+    ''' Each image keeps its own size, moved by the offsets and clipped to its cell. When firstAdd
     ''' is set, the cells first take the size of the first image.
     ''' </summary>
-    Public Sub generateSheet(ByVal columns As Integer, ByVal singleAdd As Boolean)
+    Public Sub generateSheet(ByVal columns As Integer, ByVal firstAdd As Boolean)
         Dim cnt As Integer = lstFileList.Items.Count
 
         If cnt = 0 Then
@@ -481,7 +481,7 @@ Public Class Form1
             Exit Sub
         End If
 
-        If singleAdd Then
+        If firstAdd Then
             Try
                 Using first As New Bitmap(lstFileList.Items(0).Tag.ToString)
                     txtSpriteWidth.Value = Math.Min(Math.Max(first.Width, txtSpriteWidth.Minimum), txtSpriteWidth.Maximum)
