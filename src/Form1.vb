@@ -38,15 +38,15 @@ Public Class Form1
             ' The chosen path is kept, and its folder is the starting location of the next open dialog.
             loadDir = OpenFileDialog1.FileName
 
-            Dim fnd As String
+            Dim fileName As String
 
             For Each s In OpenFileDialog1.FileNames
 
                 ' This keeps the text after the last path separator, so "C:\art\walk1.png" shows as
                 ' "walk1.png". With no separator, InStrRev gives 0 and the whole string is kept.
-                fnd = Mid$(s, InStrRev(s, IO.Path.DirectorySeparatorChar) + 1)
+                fileName = Mid$(s, InStrRev(s, IO.Path.DirectorySeparatorChar) + 1)
 
-                itmX = lstFileList.Items.Add(fnd)
+                itmX = lstFileList.Items.Add(fileName)
                 ' Tag holds the full path. Preview and reordering read the file path from here,
                 ' not from Text.
                 itmX.Tag = s
@@ -383,20 +383,20 @@ Public Class Form1
 
         nIndex = lstFileList.SelectedItems(0).Index
 
-        Dim di As String
-        Dim ds As String
+        Dim swapText As String
+        Dim swapTag As String
         If moveUp Then
 
             If nIndex = 0 Then Exit Sub
 
-            di = lstFileList.Items(nIndex - 1).Text
+            swapText = lstFileList.Items(nIndex - 1).Text
             ' Tag is an Object and is assigned to a String here through late binding.
-            ds = lstFileList.Items(nIndex - 1).Tag
+            swapTag = lstFileList.Items(nIndex - 1).Tag
             lstFileList.Items(nIndex - 1).Text = lstFileList.Items(nIndex).Text
             lstFileList.Items(nIndex - 1).Tag = lstFileList.Items(nIndex).Tag
 
-            lstFileList.Items(nIndex).Text = di
-            lstFileList.Items(nIndex).Tag = ds
+            lstFileList.Items(nIndex).Text = swapText
+            lstFileList.Items(nIndex).Tag = swapTag
 
             lstFileList.SelectedItems.Clear()
             lstFileList.Items(nIndex - 1).Selected = True
@@ -406,12 +406,12 @@ Public Class Form1
         Else
             If nIndex = lstFileList.Items.Count - 1 Then Exit Sub
 
-            di = lstFileList.Items(nIndex + 1).Text
-            ds = lstFileList.Items(nIndex + 1).Tag
+            swapText = lstFileList.Items(nIndex + 1).Text
+            swapTag = lstFileList.Items(nIndex + 1).Tag
             lstFileList.Items(nIndex + 1).Text = lstFileList.Items(nIndex).Text
             lstFileList.Items(nIndex + 1).Tag = lstFileList.Items(nIndex).Tag
-            lstFileList.Items(nIndex).Text = di
-            lstFileList.Items(nIndex).Tag = ds
+            lstFileList.Items(nIndex).Text = swapText
+            lstFileList.Items(nIndex).Tag = swapTag
 
             lstFileList.SelectedItems.Clear()
             lstFileList.Items(nIndex + 1).Selected = True
