@@ -183,13 +183,10 @@ Public Class Form1
 
         loadSettings()
 
-        Dim cmds As System.Collections.ObjectModel.ReadOnlyCollection(Of String)
-        cmds = My.Application.CommandLineArgs
-
         ' The first command-line argument is taken as a layout path. It loads after loadSettings,
         ' so its values are applied last.
         If My.Application.CommandLineArgs.Count <> 0 Then
-            loadProject(cmds(0))
+            loadProject(My.Application.CommandLineArgs(0))
         End If
 
         ' This keeps the right-hand settings panel 220 px wide. For example, a width of 780 gives
